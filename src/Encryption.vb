@@ -1,0 +1,68 @@
+Imports System
+Imports System.IO
+Imports System.Text
+Imports System.Xml
+Imports System.Security.Cryptography
+
+Public Class Encryption
+    ' Encrypts a string into bytes with TripleDES
+
+    Public Function Encrypt(ByVal plainText As String) As Byte()
+        ' Placeholder key; must match the key used by the server
+        Dim key As Byte() = {1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21, 22, 23, 24}
+
+        Dim iv As Byte() = {65, 110, 68, 26, 69, 178, 200, 219}
+
+        ' Get the bytes of the string
+        Dim bytesToBeEncrypted As Byte() = System.Text.UTF8Encoding.UTF8.GetBytes(plainText)
+
+        Dim provider As New TripleDESCryptoServiceProvider()
+
+        Dim transform As ICryptoTransform = provider.CreateEncryptor(key, iv)
+
+        Dim stream As New MemoryStream()
+        Dim cs As New CryptoStream(stream, transform, CryptoStreamMode.Write)
+        cs.Write(bytesToBeEncrypted, 0, bytesToBeEncrypted.Length)
+        cs.FlushFinalBlock()
+        stream.Position = 0
+        Dim result(CInt(stream.Length - 1)) As Byte
+        stream.Read(result, 0, CInt(stream.Length))
+        cs.Close()
+        Return result
+    End Function
+
+    Public Function Decrypt(ByVal inputInBytes As Byte()) As String
+        ' Placeholder key; must match the key used by the server
+        Dim key As Byte() = {1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21, 22, 23, 24}
+
+        Dim iv As Byte() = {65, 110, 68, 26, 69, 178, 200, 219}
+
+        Dim provider As New TripleDESCryptoServiceProvider()
+
+        Dim transform As ICryptoTransform = provider.CreateDecryptor(key, iv)
+
+        Dim stream As New MemoryStream()
+        Dim cs As New CryptoStream(stream, transform, CryptoStreamMode.Write)
+        cs.Write(inputInBytes, 0, inputInBytes.Length)
+        cs.FlushFinalBlock()
+        stream.Position = 0
+        Dim result(CInt(stream.Length - 1)) As Byte
+        stream.Read(result, 0, CInt(stream.Length))
+        cs.Close()
+        Dim EB As New System.Text.UTF8Encoding
+        Return EB.GetString(result, 0, result.Length)
+    End Function
+
+    Public Function Deserialize(ByVal XmlData As String) As DataSet
+        Dim m As New MemoryStream(System.Text.Encoding.UTF8.GetBytes(XmlData))
+        Dim ds As New DataSet
+        Dim settings As New XmlReaderSettings
+        settings.ProhibitDtd = True
+        settings.XmlResolver = Nothing
+        Dim reader As XmlReader = XmlReader.Create(m, settings)
+        ds.ReadXml(reader, XmlReadMode.InferSchema)
+        Return ds
+    End Function
+
+
+End Class
