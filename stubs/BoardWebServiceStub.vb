@@ -33,11 +33,10 @@ Module BoardWebServiceStub
         Try
             Dim operation As XElement = XDocument.Load(context.Request.InputStream).Root.Element(XName.Get("Body", SoapNamespace)).Elements().First()
             Dim strName As String = operation.Name.LocalName
-            Dim strSQL As String = ""
             If operation.Name.NamespaceName <> ServiceNamespace Or (strName <> "SQLLoadData" And strName <> "SQLRunCommand") Then
                 Throw New NotSupportedException("The stand-in does not serve " & operation.Name.ToString)
             End If
-            strSQL = encryption.Decrypt(Convert.FromBase64String(operation.Element(XName.Get("bytSQLString", ServiceNamespace)).Value))
+            Dim strSQL As String = encryption.Decrypt(Convert.FromBase64String(operation.Element(XName.Get("bytSQLString", ServiceNamespace)).Value))
             Console.WriteLine(strName & ": " & strSQL)
             Dim result As Object
             If strName = "SQLLoadData" Then

@@ -70,3 +70,25 @@ Public Class ServiceJobTests
     End Sub
 
 End Class
+
+Public Class WebServiceCallTests
+
+    <Fact>
+    Public Sub DataAccess_LoadsAndRunsSQLThroughTheWebService()
+        Dim org As Long = ServiceRun.NewOrganization("call-key")
+        Dim da As New DataAccess
+        Main.g_strLogFileName = IO.Path.GetTempFileName()
+        Main.EBWebService.Url = ServiceRun.StubSetting("EIOBoardCustomerSync_EIOBoardWebService_Service")
+        Dim ds As DataSet = da.LoadSQLFromWeb("EXEC eb_AuthenticateOrganization " & org & "," & da.DBIn("call-key"))
+        Assert.Equal(1L, da.DBOLong(ds.Tables(0).Rows(0).Item("OrganizationValidated")))
+        Assert.True(da.ExecuteSQLFromWeb("EXEC eb_InsertUpdateAccounts NULL," & da.DBIn("Call Co") & ",1,NULL,'C1'," & org))
+        Assert.Equal("Call Co", ServiceRun.AccountName(org, "C1"))
+        Assert.False(da.ExecuteSQLFromWeb("EXEC eb_NoSuchProcedure 1"))
+
+        Main.EBWebService.Url = "http://127.0.0.1:1/webservice/service.asmx"
+        Assert.Equal(0, da.LoadSQLFromWeb("EXEC eb_AuthenticateOrganization " & org & ",'call-key'").Tables.Count)
+        Assert.False(da.ExecuteSQLFromWeb("EXEC eb_InsertUpdateAccounts NULL,'Call Co',1,NULL,'C1'," & org))
+        Assert.Contains("Error contacting Server: ", IO.File.ReadAllText(Main.g_strLogFileName))
+    End Sub
+
+End Class
