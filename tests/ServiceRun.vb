@@ -15,8 +15,12 @@ Public Class ServiceRun
     Public ReadOnly LockFile As String = Path.Combine(Folder, "service.lock")
     Public Pid As Integer
 
+    Private Shared Function StubConfig() As XDocument
+        Return XDocument.Load(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "stubs.exe.config"))
+    End Function
+
     Public Shared Function StubSetting(name As String) As String
-        Return Setting(XDocument.Load(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "stubs.exe.config")), name).Value
+        Return Setting(StubConfig(), name).Value
     End Function
 
     Private Shared Function Setting(config As XDocument, name As String) As XElement
@@ -28,7 +32,7 @@ Public Class ServiceRun
         Directory.CreateDirectory(Folder)
         Dim exe As String = Path.Combine(Folder, "EIOBoardCustomerSync.exe")
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "EIOBoardCustomerSync.exe"), exe)
-        Dim config As XDocument = XDocument.Load(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "stubs.exe.config"))
+        Dim config As XDocument = StubConfig()
         Dim values As New List(Of String) From {"LogFileName", LogFile, "SyncInterval", "1"}
         values.AddRange(settings)
         For i As Integer = 0 To values.Count - 1 Step 2
