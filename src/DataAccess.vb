@@ -45,7 +45,7 @@ Public Class DataAccess
                                              Optional ByVal blnWildCard As Boolean = False, Optional ByVal blnFrontWildCard As Boolean = False, Optional ByVal blnDontTrim As Boolean = False) As String
 
         'strip out leading and trailing spaces
-        strValue = Trim(strValue)
+        If Not blnDontTrim Then strValue = Trim(strValue)
 
         If strValue = "" Then
             'not null fields are handled by trimming the value, not by replacing with a space.
@@ -105,7 +105,7 @@ Public Class DataAccess
         'check for null value input
         If IsDBNull(vntValue) Then
             Return 0
-        ElseIf vntValue = "true" Then
+        ElseIf vntValue.ToString = "true" Then
             Return 1
         Else
             'ensure the value is numeric by stripping out the non-numeric characters

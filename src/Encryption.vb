@@ -8,8 +8,8 @@ Public Class Encryption
     ' Encrypts a string into bytes with TripleDES
 
     Public Function Encrypt(ByVal plainText As String) As Byte()
-        ' Placeholder key; must match the key used by the server
-        Dim key As Byte() = {1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21, 22, 23, 24}
+        ' Key of the EncryptionKey setting (Base64); must match the key used by the server
+        Dim key As Byte() = Convert.FromBase64String(My.Settings.EncryptionKey)
 
         Dim iv As Byte() = {65, 110, 68, 26, 69, 178, 200, 219}
 
@@ -32,8 +32,8 @@ Public Class Encryption
     End Function
 
     Public Function Decrypt(ByVal inputInBytes As Byte()) As String
-        ' Placeholder key; must match the key used by the server
-        Dim key As Byte() = {1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21, 22, 23, 24}
+        ' Key of the EncryptionKey setting (Base64); must match the key used by the server
+        Dim key As Byte() = Convert.FromBase64String(My.Settings.EncryptionKey)
 
         Dim iv As Byte() = {65, 110, 68, 26, 69, 178, 200, 219}
 

@@ -64,6 +64,7 @@ Module Main
             LogToFile("Testing customer's database connection")
             Dim dbconn As New Odbc.OdbcConnection(g_strConnectionString)
             dbconn.Open()
+            dbconn.Close()
             LogToFile("Customer's database connection succeeded")
         Catch ex As Exception
             LogToFile("Customer database connection failed. (" & ex.Message.ToString & ")")
@@ -90,6 +91,8 @@ Module Main
         tmrSyncTimer = New System.Timers.Timer(byMiliSeconds)
         ' Hook up the Elapsed event for the timer.  
         AddHandler tmrSyncTimer.Elapsed, AddressOf tmrSyncTimer_Timer
+        ' Fire once; the handler starts the timer again when the sync is over, so that syncs never overlap.
+        tmrSyncTimer.AutoReset = False
         tmrSyncTimer.Enabled = True
 
         ' If the timer is declared in a long-running method, use 
@@ -102,6 +105,7 @@ Module Main
 
     Public Sub tmrSyncTimer_Timer(ByVal source As Object, ByVal e As ElapsedEventArgs)
         SyncCustomers()
+        CType(source, System.Timers.Timer).Start()
     End Sub
 
     Public Sub SyncCustomers()

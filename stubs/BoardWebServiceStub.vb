@@ -1,7 +1,8 @@
 ' Stand-in for the board's SOAP web service (the server of src/EIOBoardWebService/Service.vb).
 ' It serves only what the sync service calls, SQLLoadData and SQLRunCommand, over HTTP on this
-' machine: it decrypts the statement with src/Encryption.vb, turns T-SQL's "EXEC name a,b" into
-' MariaDB's "CALL name(a,b)" and runs it through ODBC on its own database (stubs/board.sql).
+' machine: it decrypts the statement with src/Encryption.vb (key: the EncryptionKey setting's
+' default), turns T-SQL's "EXEC name a,b" into MariaDB's "CALL name(a,b)" and runs it through
+' ODBC on its own database (stubs/board.sql).
 ' Usage: mono BoardWebServiceStub.exe http://127.0.0.1:PORT/ "ODBC connection string"
 Imports System.Data.Odbc
 Imports System.IO

@@ -33,6 +33,7 @@ Public Class DataAccessRuleTests
         Assert.Equal(0L, da.DBOLong(DBNull.Value))
         Assert.Equal(1L, da.DBOLong("true"))
         Assert.Equal(42L, da.DBOLong("42 units"))
+        Assert.Equal(7L, da.DBOLong(7))
         Assert.Equal("", da.DBOStr(DBNull.Value))
         Assert.Equal("Big Co", da.DBOStr("  Big Co "))
     End Sub

@@ -41,10 +41,24 @@ Public Class ServiceJobTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Sync_LongerThanTheInterval_DoesNotOverlapTheNextOne()
+        Dim org As Long = ServiceRun.NewOrganization("long-key")
+        Using service As New ServiceRun("OrganizationID", org, "OrganizationKey", "long-key",
+                                        "DBQuery", "SELECT CONCAT('Row ', seq), CONCAT('R', seq) FROM seq_1_to_100")
+            Assert.True(service.WaitForLog("Customers Syncronized"), service.Log())
+            Assert.Equal("Row 100", ServiceRun.AccountName(org, "R100"))
+            Dim log As String = service.Log()
+            Dim secondPass As Integer = log.IndexOf("Attempting to Sync Customers", log.IndexOf("Attempting to Sync Customers") + 1)
+            Assert.True(secondPass = -1 OrElse secondPass > log.IndexOf("Customers Syncronized"), log)
+        End Using
+    End Sub
+
     <Theory>
     <InlineData("OrganizationKey", "wrong-key", "Organization Authenticated Failed for OrganizationID")>
     <InlineData("ConnectionString", "Driver={MariaDB Unicode};Server=127.0.0.1;Port=1;Database=customerdb;Uid=customer;Pwd=customer", "Customer database connection failed. (")>
     <InlineData("EIOBoardCustomerSync_EIOBoardWebService_Service", "http://127.0.0.1:1/webservice/service.asmx", "Error contacting Server: ")>
+    <InlineData("EncryptionKey", "GBcWFRQTEhEQDw4NDAsKCQgHBgUEAwIB", "Error contacting Server: ")>
     Public Sub StartFailure_IsLoggedAndEndsTheProgram(name As String, value As String, expected As String)
         Dim org As Long = ServiceRun.NewOrganization("right-key")
         Using service As New ServiceRun("OrganizationID", org, "OrganizationKey", "right-key", name, value)
