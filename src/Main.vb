@@ -43,7 +43,7 @@ Module Main
     Public Sub StartupApplication()
 
         Dim tmrSyncTimer As System.Timers.Timer
-        Dim byMiliSeconds As Long
+        Dim lngMilliseconds As Long
 
         Try
             LoadSettings()
@@ -87,8 +87,8 @@ Module Main
         LogToFile("DB query to be run: " & g_strDBQuery)
 
         ' Create a timer with the configured interval.
-        byMiliSeconds = g_lngSyncInterval * 1000
-        tmrSyncTimer = New System.Timers.Timer(byMiliSeconds)
+        lngMilliseconds = g_lngSyncInterval * 1000
+        tmrSyncTimer = New System.Timers.Timer(lngMilliseconds)
         ' Hook up the Elapsed event for the timer.  
         AddHandler tmrSyncTimer.Elapsed, AddressOf tmrSyncTimer_Timer
         ' Fire once; the handler starts the timer again when the sync is over, so that syncs never overlap.
