@@ -11,8 +11,6 @@ Public Class DataAccess
         Dim strXML As String
         Dim objEncryption As New Encryption
 
-        strXML = Nothing
-
         Try
 
             strXML = objEncryption.Decrypt(Main.EBWebService.SQLLoadData(objEncryption.Encrypt(strSQL)))
@@ -20,14 +18,12 @@ Public Class DataAccess
 
         Catch ex As Exception
             LogToFile("Error contacting Server: " & ex.Message)
-            strXML = ""
         End Try
         Return ds
     End Function
 
     Public Function ExecuteSQLFromWeb(ByVal strSQL As String) As Boolean
 
-        Dim ds As New DataSet
         Dim objEncryption As New Encryption
 
         Try

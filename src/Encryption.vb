@@ -49,8 +49,7 @@ Public Class Encryption
         Dim result(CInt(stream.Length - 1)) As Byte
         stream.Read(result, 0, CInt(stream.Length))
         cs.Close()
-        Dim EB As New System.Text.UTF8Encoding
-        Return EB.GetString(result, 0, result.Length)
+        Return System.Text.UTF8Encoding.UTF8.GetString(result)
     End Function
 
     Public Function Deserialize(ByVal XmlData As String) As DataSet

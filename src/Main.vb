@@ -67,7 +67,7 @@ Module Main
             dbconn.Close()
             LogToFile("Customer's database connection succeeded")
         Catch ex As Exception
-            LogToFile("Customer database connection failed. (" & ex.Message.ToString & ")")
+            LogToFile("Customer database connection failed. (" & ex.Message & ")")
             EndEntireProgram()
         End Try
 
@@ -79,7 +79,7 @@ Module Main
             End If
 
         Catch ex As Exception
-            LogToFile("Error attempting to Authenticate.  Check EIOBoard server connection settings. (" & ex.Message.ToString & ")")
+            LogToFile("Error attempting to Authenticate.  Check EIOBoard server connection settings. (" & ex.Message & ")")
             EndEntireProgram()
         End Try
 
@@ -125,8 +125,8 @@ Module Main
             Dim DBReader As Odbc.OdbcDataReader
             DBReader = DBCmd.ExecuteReader
             Do While DBReader.Read
-                strAccountID = DBReader.GetString(0).ToString
-                strAccountName = DBReader.GetString(1).ToString
+                strAccountID = DBReader.GetString(0)
+                strAccountName = DBReader.GetString(1)
                 LogToFile("Sycronizing " & strAccountID & " (" & strAccountName & ")", True)
                 UpdateAccountInfo(strAccountName, strAccountID)
             Loop
@@ -137,7 +137,7 @@ Module Main
             DBCmd.Dispose()
             DBConn.Close()
         Catch ex As Exception
-            LogToFile("Customer database connection or DBQuery failed. (" & ex.Message.ToString & ")")
+            LogToFile("Customer database connection or DBQuery failed. (" & ex.Message & ")")
             EndEntireProgram()
         End Try
 
